@@ -10,7 +10,7 @@ Public Class Form1
 
 #Region "Things"
 
-    Dim AuthString As String = "Server=203.0.113.10;User ID=YOUR_USER;Password=YOUR_PASSWORD;Database=oemiserver_base1;"
+    Dim AuthString As String = My.Settings.AuthString
     Dim SQLconntections As New MySqlConnection(AuthString)
     Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         My.Settings.Reload()
