@@ -2,7 +2,8 @@
 # Starts the program as a user does, with the stand-ins from stubs/: the local MariaDB holding
 # the stand-in rows, a file server for the mod zips and the photo on 127.0.0.1:8765, a game
 # folder (/tmp/oemi13-game) holding plugins\Test.dll and upd.exe, and the xdg-open stand-in.
-# Without a DISPLAY it starts an Xvfb on :99 that outlives a restart of the program.
+# Without a DISPLAY it starts an Xvfb on :99 with a window manager (openbox), both outliving a
+# restart of the program.
 set -e
 root="$(cd "$(dirname "$0")" && pwd)"
 game=/tmp/oemi13-game
@@ -25,6 +26,7 @@ fi
 if [ -z "$DISPLAY" ]; then
   export DISPLAY=:99
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1024x768x24 >/dev/null 2>&1 & sleep 2; }
+  pgrep openbox >/dev/null || { openbox >/dev/null 2>&1 & sleep 1; }
 fi
 cd "$game"
 PATH="$root/stubs/bin:$PATH" exec mono OEMI13.exe

@@ -148,13 +148,18 @@ Public Class FlatTabControl
     Public Property ActiveColor As Color = Color.FromArgb(35, 168, 109)
 
     Public Sub New()
-        DrawMode = TabDrawMode.OwnerDrawFixed
+        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
     End Sub
 
-    Protected Overrides Sub OnDrawItem(ByVal e As DrawItemEventArgs)
-        Using Back As New SolidBrush(If(e.Index = SelectedIndex, ActiveColor, BaseColor)), Format As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
-            e.Graphics.FillRectangle(Back, e.Bounds)
-            e.Graphics.DrawString(TabPages(e.Index).Text, Font, Brushes.White, e.Bounds, Format)
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        e.Graphics.Clear(BaseColor)
+        Using Format As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+            For i As Integer = 0 To TabCount - 1
+                Using Back As New SolidBrush(If(i = SelectedIndex, ActiveColor, BaseColor))
+                    e.Graphics.FillRectangle(Back, GetTabRect(i))
+                End Using
+                e.Graphics.DrawString(TabPages(i).Text, Font, Brushes.White, GetTabRect(i), Format)
+            Next
         End Using
     End Sub
 End Class
@@ -193,6 +198,11 @@ Public MustInherit Class FlatCaptionButton
     Public Sub New()
         SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint, True)
         Cursor = Cursors.Hand
+    End Sub
+
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        BringToFront()
     End Sub
 
     Protected MustOverride Sub DrawGlyph(ByVal G As Graphics, ByVal Fore As Pen)
