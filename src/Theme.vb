@@ -39,13 +39,6 @@ Public Class FormSkin
         End If
     End Sub
 
-    Protected Overrides Sub OnMouseDoubleClick(ByVal e As MouseEventArgs)
-        MyBase.OnMouseDoubleClick(e)
-        If HeaderMaximize AndAlso e.Y < HeaderHeight Then
-            ParentForm.WindowState = If(ParentForm.WindowState = FormWindowState.Maximized, FormWindowState.Normal, FormWindowState.Maximized)
-        End If
-    End Sub
-
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim G As Graphics = e.Graphics
         G.Clear(BaseColor)
@@ -110,13 +103,10 @@ Public Class FlatListBox
         End Set
     End Property
 
-    Public Property SelectedIndex As Integer
+    Public ReadOnly Property SelectedIndex As Integer
         Get
             Return ListBx.SelectedIndex
         End Get
-        Set(ByVal value As Integer)
-            ListBx.SelectedIndex = value
-        End Set
     End Property
 
     Public Sub AddItem(ByVal item As String)
