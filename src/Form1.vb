@@ -253,20 +253,20 @@ Public Class Form1
 
     Private Sub PictureBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox4.Click
         SetPolski()
-        polski.Checked = My.Settings.pol
         With My.Settings
             .pol = True
             .ang = False
         End With
+        polski.Checked = My.Settings.pol
     End Sub
 
     Private Sub PictureBox3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox3.Click
         SetEnglish()
-        anglielski.Checked = My.Settings.ang
         With My.Settings
             .pol = False
             .ang = True
         End With
+        anglielski.Checked = My.Settings.ang
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -285,22 +285,22 @@ Public Class Form1
     Private Sub polski_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles polski.CheckedChanged
         If polski.Checked = True Then
             SetPolski()
-            polski.Checked = My.Settings.pol
             With My.Settings
                 .pol = True
                 .ang = False
             End With
+            polski.Checked = My.Settings.pol
         End If
     End Sub
 
     Private Sub anglielski_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles anglielski.CheckedChanged
         If anglielski.Checked = True Then
             SetEnglish()
-            anglielski.Checked = My.Settings.ang
             With My.Settings
                 .pol = False
                 .ang = True
             End With
+            anglielski.Checked = My.Settings.ang
         End If
     End Sub
 

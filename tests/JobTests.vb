@@ -188,15 +188,17 @@ Public Class JobTests
     Public Sub J6_Language_switches_every_text_and_comes_back_at_the_next_start()
         Dim form As Form1 = StartForm1()
         form.anglielski.Checked = True
+        Assert.True(form.anglielski.Checked And Not form.polski.Checked)
         Assert.Equal({"Author:", "Install", "Maps", "Delete"}, {form.autor.Text, form.downbtnmod.Text, form.maptab.Text, form.usnbtn.Text})
         Assert.Equal({App.Resources.English.downinfo, App.Resources.English.test}, {App.MyProject.Forms.Form2.downinfo.Text, App.MyProject.Forms.Form2.test.Text})
         Assert.True(App.MySettings.Default.ang And Not App.MySettings.Default.pol)
         Click(form.PictureBox4)
         Assert.Equal({"Autor:", "Instalacja", "Mapy"}, {form.autor.Text, form.downbtnmod.Text, form.maptab.Text})
         Assert.Equal(App.Resources.Polski.downinfo, App.MyProject.Forms.Form2.downinfo.Text)
-        Assert.True(App.MySettings.Default.pol)
+        Assert.True(App.MySettings.Default.pol And form.polski.Checked)
         Click(form.PictureBox3)
         Assert.Equal("Buses", form.bustab.Text)
+        Assert.True(form.anglielski.Checked)
         form.Close()
 
         form = StartForm1()
@@ -204,6 +206,7 @@ Public Class JobTests
         Assert.Equal("Select a bus from the list", form.select1.Text)
         form.polski.Checked = True
         Assert.Equal("Autobusy", form.bustab.Text)
+        Assert.True(form.polski.Checked And Not form.anglielski.Checked)
     End Sub
 
     <Fact>
