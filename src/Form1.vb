@@ -11,7 +11,7 @@ Public Class Form1
 #Region "Things"
 
     Dim AuthString As String = My.Settings.AuthString
-    Dim SQLconntections As New MySqlConnection(AuthString)
+    Dim SQLconnection As New MySqlConnection(AuthString)
     Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         My.Settings.Reload()
         If My.Settings.pol = True Then
@@ -23,8 +23,7 @@ Public Class Form1
         ' If the server cannot be reached, the window closes before any list is filled. The
         ' message appears only in the language flagged in settings.
         Try
-            Dim sqlConext As New MySqlConnection(AuthString)
-            SQLconntections.Open()
+            SQLconnection.Open()
         Catch ex As Exception
             If My.Settings.pol = True Then
                 MsgBox(My.Resources.Polski.connecterror)
@@ -73,7 +72,7 @@ Public Class Form1
         With CMDsql
             .CommandText = CMD
             .CommandType = CommandType.Text
-            .Connection = SQLconntections
+            .Connection = SQLconnection
             .ExecuteNonQuery()
         End With
         CMDsql.Dispose()
