@@ -22,7 +22,7 @@ Partial Class Form1
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.link = New OEMI_1._3.FormSkin()
+        Me.skin = New OEMI_1._3.FormSkin()
         Me.anglielski = New System.Windows.Forms.RadioButton()
         Me.polski = New System.Windows.Forms.RadioButton()
         Me.aktualizacje = New OEMI_1._3.FlatButton()
@@ -61,7 +61,7 @@ Partial Class Form1
         Me.PictureBox2 = New System.Windows.Forms.PictureBox()
         Me.FlatMini1 = New OEMI_1._3.FlatMini()
         Me.FlatClose1 = New OEMI_1._3.FlatClose()
-        Me.link.SuspendLayout()
+        Me.skin.SuspendLayout()
         CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Tabsy.SuspendLayout()
@@ -71,31 +71,31 @@ Partial Class Form1
         CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'link
+        'skin
         '
-        Me.link.BackColor = System.Drawing.Color.White
-        Me.link.BaseColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(70, Byte), Integer), CType(CType(73, Byte), Integer))
-        Me.link.BorderColor = System.Drawing.Color.FromArgb(CType(CType(53, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(60, Byte), Integer))
-        Me.link.Controls.Add(Me.anglielski)
-        Me.link.Controls.Add(Me.polski)
-        Me.link.Controls.Add(Me.aktualizacje)
-        Me.link.Controls.Add(Me.LinkLabel1)
-        Me.link.Controls.Add(Me.PictureBox4)
-        Me.link.Controls.Add(Me.PictureBox3)
-        Me.link.Controls.Add(Me.statusbar)
-        Me.link.Controls.Add(Me.Tabsy)
-        Me.link.Controls.Add(Me.FlatMini1)
-        Me.link.Controls.Add(Me.FlatClose1)
-        Me.link.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.link.FlatColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(168, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.link.Font = New System.Drawing.Font("Segoe UI", 12.0!)
-        Me.link.HeaderColor = System.Drawing.Color.FromArgb(CType(CType(45, Byte), Integer), CType(CType(47, Byte), Integer), CType(CType(49, Byte), Integer))
-        Me.link.HeaderMaximize = False
-        Me.link.Location = New System.Drawing.Point(0, 0)
-        Me.link.Name = "link"
-        Me.link.Size = New System.Drawing.Size(643, 473)
-        Me.link.TabIndex = 0
-        Me.link.Text = "OMSI Easy Mod Installer 1.4.1"
+        Me.skin.BackColor = System.Drawing.Color.White
+        Me.skin.BaseColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(70, Byte), Integer), CType(CType(73, Byte), Integer))
+        Me.skin.BorderColor = System.Drawing.Color.FromArgb(CType(CType(53, Byte), Integer), CType(CType(58, Byte), Integer), CType(CType(60, Byte), Integer))
+        Me.skin.Controls.Add(Me.anglielski)
+        Me.skin.Controls.Add(Me.polski)
+        Me.skin.Controls.Add(Me.aktualizacje)
+        Me.skin.Controls.Add(Me.LinkLabel1)
+        Me.skin.Controls.Add(Me.PictureBox4)
+        Me.skin.Controls.Add(Me.PictureBox3)
+        Me.skin.Controls.Add(Me.statusbar)
+        Me.skin.Controls.Add(Me.Tabsy)
+        Me.skin.Controls.Add(Me.FlatMini1)
+        Me.skin.Controls.Add(Me.FlatClose1)
+        Me.skin.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.skin.FlatColor = System.Drawing.Color.FromArgb(CType(CType(35, Byte), Integer), CType(CType(168, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.skin.Font = New System.Drawing.Font("Segoe UI", 12.0!)
+        Me.skin.HeaderColor = System.Drawing.Color.FromArgb(CType(CType(45, Byte), Integer), CType(CType(47, Byte), Integer), CType(CType(49, Byte), Integer))
+        Me.skin.HeaderMaximize = False
+        Me.skin.Location = New System.Drawing.Point(0, 0)
+        Me.skin.Name = "skin"
+        Me.skin.Size = New System.Drawing.Size(643, 473)
+        Me.skin.TabIndex = 0
+        Me.skin.Text = "OMSI Easy Mod Installer 1.4.1"
         '
         'anglielski
         '
@@ -587,14 +587,14 @@ Partial Class Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(643, 473)
-        Me.Controls.Add(Me.link)
+        Me.Controls.Add(Me.skin)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "OMEI Easy Mod Installer 1.4.1"
         Me.TransparencyKey = System.Drawing.Color.Fuchsia
-        Me.link.ResumeLayout(False)
-        Me.link.PerformLayout()
+        Me.skin.ResumeLayout(False)
+        Me.skin.PerformLayout()
         CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
         Me.Tabsy.ResumeLayout(False)
@@ -607,7 +607,7 @@ Partial Class Form1
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents link As OEMI_1._3.FormSkin
+    Friend WithEvents skin As OEMI_1._3.FormSkin
     Friend WithEvents FlatMini1 As OEMI_1._3.FlatMini
     Friend WithEvents FlatClose1 As OEMI_1._3.FlatClose
     Friend WithEvents Tabsy As OEMI_1._3.FlatTabControl

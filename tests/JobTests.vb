@@ -224,8 +224,8 @@ Public Class JobTests
         Dim form As Form1 = StartForm1()
         Dim start As Point = form.Location
         Dim mouse As Type = GetType(Control)
-        mouse.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.link, {New MouseEventArgs(MouseButtons.Left, 1, 100, 10, 0)})
-        mouse.GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.link, {New MouseEventArgs(MouseButtons.Left, 0, 130, 30, 0)})
+        mouse.GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.skin, {New MouseEventArgs(MouseButtons.Left, 1, 100, 10, 0)})
+        mouse.GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form.skin, {New MouseEventArgs(MouseButtons.Left, 0, 130, 30, 0)})
         Assert.Equal(New Point(start.X + 30, start.Y + 20), form.Location)
         Click(form.FlatMini1)
         WaitFor(Function() form.WindowState = FormWindowState.Minimized)
