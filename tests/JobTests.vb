@@ -111,7 +111,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J1_Load_fills_both_lists_with_row_n_plus_1_at_position_n()
+    Public Sub Load_fills_both_lists_with_row_n_plus_1_at_position_n()
         Dim form As Form1 = StartForm1()
         Assert.True(form.Visible)
         Assert.Equal({"Bus A", "Bus B", "Bus C"}, form.FlatListBox1.items)
@@ -119,14 +119,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J1a_Unreachable_server_closes_the_window_before_the_lists_fill()
+    Public Sub Unreachable_server_closes_the_window_before_the_lists_fill()
         Dim form As Form1 = StartForm1("Server=127.0.0.1;Port=1;User ID=oemi;Password=oemi;Database=oemiserver_base1;")
         Assert.False(form.Visible)
         Assert.Empty(form.FlatListBox1.items)
     End Sub
 
     <Fact>
-    Public Sub J1b_Missing_plugin_closes_the_window_after_the_lists_fill()
+    Public Sub Missing_plugin_closes_the_window_after_the_lists_fill()
         Environment.CurrentDirectory = Work
         Dim form As Form1 = StartForm1()
         Assert.False(form.Visible)
@@ -134,7 +134,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J2_Clicking_a_bus_shows_its_details_and_Delete_when_installed()
+    Public Sub Clicking_a_bus_shows_its_details_and_Delete_when_installed()
         Dim form As Form1 = StartForm1()
         ClickItem(form.FlatListBox1, 1)
         Assert.Equal({"Bus B", "Autor 2", "20 MB", "Opis Bus B"}, {form.select1.Text, form.select2.Text, form.select3.Text, form.infobus.Text})
@@ -145,7 +145,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J3_Clicking_a_map_shows_its_details_and_Delete_when_installed()
+    Public Sub Clicking_a_map_shows_its_details_and_Delete_when_installed()
         Dim form As Form1 = StartForm1()
         form.Tabsy.SelectedTab = form.maptab
         Directory.CreateDirectory(Path.Combine(TestFolder, "mapB"))
@@ -166,7 +166,7 @@ Public Class JobTests
     End Function
 
     <Fact>
-    Public Sub J4_Install_unzips_the_download_into_the_game_folder_and_a_missing_file_installs_nothing()
+    Public Sub Install_unzips_the_download_into_the_game_folder_and_a_missing_file_installs_nothing()
         Dim form As Form1 = StartForm1()
         Assert.Equal("Bus A", Install(form, 0).nazwa3.Text)
         Assert.True(File.Exists(Path.Combine(TestFolder, "busA", "mod.txt")))
@@ -175,7 +175,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J5_Delete_refuses_a_folder_outside_the_start_folder()
+    Public Sub Delete_refuses_a_folder_outside_the_start_folder()
         Directory.CreateDirectory(OutsideFolder)
         Dim form As Form1 = StartForm1()
         ClickItem(form.FlatListBox1, 2)
@@ -185,7 +185,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J6_Language_switches_every_text_and_comes_back_at_the_next_start()
+    Public Sub Language_switches_every_text_and_comes_back_at_the_next_start()
         Dim form As Form1 = StartForm1()
         form.anglielski.Checked = True
         Assert.True(form.anglielski.Checked And Not form.polski.Checked)
@@ -210,7 +210,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J7_Check_for_updates_starts_upd_exe_from_the_working_folder()
+    Public Sub Check_for_updates_starts_upd_exe_from_the_working_folder()
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "upd.exe"), Path.Combine(GameFolder, "upd.exe"), True)
         File.Delete(Path.Combine(GameFolder, "upd.log"))
         Dim form As Form1 = StartForm1()
@@ -220,7 +220,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J9_Header_drags_the_window_and_the_caption_buttons_minimize_and_close_it()
+    Public Sub Header_drags_the_window_and_the_caption_buttons_minimize_and_close_it()
         Dim form As Form1 = StartForm1()
         Dim start As Point = form.Location
         Dim mouse As Type = GetType(Control)
